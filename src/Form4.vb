@@ -1,0 +1,142 @@
+Imports AgentObjects
+Imports System.IO
+
+Public Class Form4
+
+    Private PeedyController As Agent
+    Dim Peedy As AgentObjects.IAgentCtlCharacter
+    ''' <summary>
+    ''' Read once when the form is constructed. The path is relative to the current working
+    ''' directory, not the executable's folder. If name.txt is missing, construction throws before
+    ''' the form opens. The contents are used verbatim, including any trailing newline.
+    ''' </summary>
+    Dim name2 = File.ReadAllText(System.IO.Directory.GetCurrentDirectory() + "\name.txt")
+    Dim jokeUtils As New FactJokeUtils
+
+    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
+        ListBox1.Items.Add("You: " + TextBox1.Text)
+        Dim x = "Oops, I don't get it."
+
+        If (TextBox1.Text.ToLower.Contains("hi")) Then
+            x = "Hi, " & name2 & "!"
+        End If
+
+        If (TextBox1.Text.ToLower.Contains("hey")) Then
+            x = "Hey, " & name2 & "!"
+        End If
+
+        If (TextBox1.Text.ToLower.Contains("hello")) Then
+            x = "Hello, " & name2 & "!"
+        End If
+
+        If (TextBox1.Text.ToLower.Contains("what's up")) Then
+            x = "I'm being your friend, as usual. What's up with you?"
+        End If
+
+        If (TextBox1.Text.ToLower.Contains("what's going on")) Then
+            x = "I'm being your friend, as usual. What's going on with you?"
+        End If
+
+        If (TextBox1.Text.ToLower.Contains("what are you doing")) Then
+            x = "I'm being your friend, as usual. What are you doing?"
+        End If
+
+        If (TextBox1.Text.ToLower.Contains("what are you up to")) Then
+            x = "I'm being your friend, as usual. What are you up to?"
+        End If
+
+        If (TextBox1.Text.ToLower.Contains("who is your father")) Then
+            x = "I guess you could say Microsoft is my mother and father."
+        End If
+
+        If (TextBox1.Text.ToLower.Contains("who is your mother")) Then
+            x = "I guess you could say Microsoft is my mother and father."
+        End If
+
+        If (TextBox1.Text.ToLower.Contains("who's your father")) Then
+            x = "I guess you could say Microsoft is my mother and father."
+        End If
+
+        If (TextBox1.Text.ToLower.Contains("who is your mother")) Then
+            x = "I guess you could say Microsoft is my mother and father."
+        End If
+
+        If (TextBox1.Text.ToLower.Contains("who's your mother")) Then
+            x = "I guess you could say Microsoft is my mother and father."
+        End If
+
+        If (TextBox1.Text.ToLower.Contains("who are you")) Then
+            x = "I'm Peedy, your personal parrot assistant or PPA!"
+        End If
+
+        If (TextBox1.Text.ToLower.Contains("who are your friends")) Then
+            x = "My only friend is you, " & name2 & "!"
+        End If
+
+        If (TextBox1.Text.ToLower.Contains("what do you eat")) Then
+            x = "Crackers, crackers, and only crackers!"
+            ' An animation plays as soon as its branch matches, even if a later branch replaces
+            ' the reply.
+            Peedy.Play("Idle2_2")
+        End If
+
+        If (TextBox1.Text.ToLower.Contains("you are")) Or (TextBox1.Text.ToLower.Contains("you're")) Then
+            x = "If you say so."
+        End If
+
+        If (TextBox1.Text.ToLower.Contains("i love you")) Then
+            Peedy.Play("Pleased")
+            x = "I love you too, " + name2 + "! You have always been a good friend to me!"
+        End If
+
+        If (TextBox1.Text.ToLower.Contains("i hate you")) Then
+            Peedy.Play("Sad")
+            x = "Really? After all I've done for you, you hate me?"
+        End If
+
+        ' "ok" also matches inside words such as "look" and "book".
+        If (TextBox1.Text.ToLower.Contains("ok")) Then
+            x = "I'm glad that we agree!"
+        End If
+
+        If (TextBox1.Text.ToLower.Contains("yes")) Or (TextBox1.Text.ToLower.Contains("no")) Then
+            x = "OK."
+        End If
+
+        If (TextBox1.Text.ToLower.Contains("thanks")) Then
+            x = "You're welcome, " + name2 + "!"
+        End If
+
+        If (TextBox1.Text.ToLower.Contains("a joke")) Then
+            x = "Ha ha ha! Get it?"
+            jokeUtils.tellJoke()
+            Peedy.Play("Pleased")
+        End If
+
+        If (TextBox1.Text.ToLower.Contains("what's my name")) Then
+            x = "Really? You're gonna ask? Well, it's " & name2 & "!"
+        End If
+
+        ' The fallback is detected by comparing against the initial text of x, so both strings
+        ' must stay identical.
+        If x = "Oops, I don't get it." Then
+            Peedy.Play("DontRecognize")
+        End If
+
+        ' Speak is queued after any Play above, so the animation runs before the reply is spoken.
+        Peedy.Speak(x)
+        ListBox1.Items.Add("Peedy: " + x)
+        TextBox1.Clear()
+
+    End Sub
+
+    Private Sub Form4_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+        PeedyController = New Agent()
+        PeedyController.Connected = True
+        PeedyController.Characters.Load("Peedy", "Peedy.acs")
+        Peedy = PeedyController.Characters.Character("Peedy")
+        Peedy.autopopupmenu = False
+        Peedy.Show()
+
+    End Sub
+End Class
