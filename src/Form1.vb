@@ -14,8 +14,8 @@ Public Class Form1 ' MS Agent
     ''' </summary>
     Private currentdir = System.IO.Directory.GetCurrentDirectory()
     ''' <summary>
-    ''' Read once, when the form is constructed and before Form1_Load runs. Names written later to
-    ''' name.txt, at the first-run prompt or by Button6, are not seen until the next start.
+    ''' Read when the form is constructed, before Form1_Load runs, and set again wherever Form1
+    ''' writes name.txt: at the first-run prompt and by Button6.
     ''' </summary>
     Private name2 = If(System.IO.File.Exists(currentdir & "\name.txt"), System.IO.File.ReadAllText(currentdir & "\name.txt"), "")
     Dim startedTimer As Integer = 0
@@ -58,6 +58,7 @@ Public Class Form1 ' MS Agent
             ' The name is saved before the "Yes" marker. If the program stops between these two
             ' lines, the introduction runs again next time.
             System.IO.File.WriteAllText(currentdir & "\name.txt", enteredName)
+            name2 = enteredName
             System.IO.File.WriteAllText(currentdir & "\intro.txt", "Yes")
             Peedy.Play("Greet")
             Peedy.Speak(enteredName & ". That's a nice name.")
@@ -66,9 +67,9 @@ Public Class Form1 ' MS Agent
             Peedy.Stop()
             Peedy.Speak("The main program is minimized. Double-click on me to open it.")
         Else
-            ' Next(0, 6) yields 0 to 5. On 0 no greeting is said, only the line about the
+            ' Next(0, 7) yields 0 to 6. On 0 no greeting is said, only the line about the
             ' minimized program.
-            Dim num As Integer = jokeUtils.rn.Next(0, 6)
+            Dim num As Integer = jokeUtils.rn.Next(0, 7)
             If (num = 1) Then
                 Peedy.Speak("Hello again, " & name2 & "!")
             End If
@@ -93,7 +94,7 @@ Public Class Form1 ' MS Agent
     End Sub
 
     Sub agent_Click(ByVal CharacterID As Object, ByVal Button As Object, ByVal Shift As Object, ByVal X As Object, ByVal Y As Object) Handles PeedyController.Click
-
+        ContextMenuStrip1.Show(Cursor.Position)
     End Sub
 
     Private Sub Form1_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
@@ -186,9 +187,8 @@ Public Class Form1 ' MS Agent
     End Sub
 
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
-        ' Takes effect at the next start, because name2 keeps the value read when the form was
-        ' built.
         System.IO.File.WriteAllText(currentdir & "\name.txt", TextBox1.Text)
+        name2 = TextBox1.Text
     End Sub
 
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
