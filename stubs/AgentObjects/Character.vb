@@ -46,8 +46,7 @@ Friend Class Character
     End Sub
 
     Public Sub Speak(ByVal Text As String) Implements IAgentCtlCharacter.Speak
-        window.Said = Text
-        window.Report(": " & Text)
+        window.Speak(Text)
     End Sub
 
     Public Sub Play(ByVal Animation As String) Implements IAgentCtlCharacter.Play

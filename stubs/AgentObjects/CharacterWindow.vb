@@ -32,16 +32,13 @@ Friend Class CharacterWindow
         AddHandler ContextMenuStrip.Opening, AddressOf ListCommands
     End Sub
 
-    Private _said As String = ""
-    Friend Property Said As String
-        Get
-            Return _said
-        End Get
-        Set(ByVal value As String)
-            _said = value
-            Invalidate()
-        End Set
-    End Property
+    Private said As String = ""
+
+    Friend Sub Speak(ByVal text As String)
+        said = text
+        Invalidate()
+        Report(": " & text)
+    End Sub
 
     Friend Sub Report(ByVal request As String)
         Console.WriteLine(Text & request)
@@ -49,7 +46,7 @@ Friend Class CharacterWindow
 
     Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
         MyBase.OnPaint(e)
-        e.Graphics.DrawString(Said, Font, SystemBrushes.ControlText, ClientRectangle)
+        e.Graphics.DrawString(said, Font, SystemBrushes.ControlText, ClientRectangle)
     End Sub
 
     Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
@@ -65,9 +62,7 @@ Friend Class CharacterWindow
         Location += New Size(e.X - grab.X, e.Y - grab.Y)
         If Not dragged Then
             dragged = True
-            For Each client In Clients.ToArray()
-                client.Owner.RaiseDragStart(Text, PointToScreen(e.Location))
-            Next
+            RaiseOnEach(Sub(agent) agent.RaiseDragStart(Text, PointToScreen(e.Location)))
         End If
     End Sub
 
@@ -82,17 +77,20 @@ Friend Class CharacterWindow
 
     Private Sub clickTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles clickTimer.Tick
         clickTimer.Stop()
-        For Each client In Clients.ToArray()
-            client.Owner.RaiseClick(Text, clicked)
-        Next
+        RaiseOnEach(Sub(agent) agent.RaiseClick(Text, clicked))
     End Sub
 
     Protected Overrides Sub OnMouseDoubleClick(ByVal e As MouseEventArgs)
         MyBase.OnMouseDoubleClick(e)
         If e.Button <> MouseButtons.Left Then Return
         clickTimer.Stop()
+        RaiseOnEach(Sub(agent) agent.RaiseDblClick(Text, PointToScreen(e.Location)))
+    End Sub
+
+    ''' <summary>Raises an event on every control that loaded this character; a handler may load more.</summary>
+    Private Sub RaiseOnEach(ByVal raise As Action(Of Agent))
         For Each client In Clients.ToArray()
-            client.Owner.RaiseDblClick(Text, PointToScreen(e.Location))
+            raise(client.Owner)
         Next
     End Sub
 
