@@ -34,14 +34,17 @@ Public Class StartTests
     Public Sub RandomRemarksSkipTheFirstTickThenUseTheName()
         Dim form = Start(NewFolder("Yes"))
         Dim ticks = 0
-        AddHandler form.RandMessageTimer.Tick, Sub() ticks += 1
+        Dim once As EventHandler = Sub()
+                                       ticks += 1
+                                       form.RandMessageTimer.Interval = 300000
+                                   End Sub
+        AddHandler form.RandMessageTimer.Tick, once
         Said()
         form.RandMessageTimer.Interval = 1
-        Do While ticks = 0
-            Pump(1)
-        Loop
-        form.RandMessageTimer.Interval = 300000
+        Pump(300)
+        RemoveHandler form.RandMessageTimer.Tick, once
 
+        Assert.Equal(1, ticks)
         Assert.Empty(Said())
         Assert.NotEmpty(Remark(form, ", Ann!"))
     End Sub
