@@ -17,11 +17,11 @@ Public Class Form4
         ListBox1.Items.Add("You: " + TextBox1.Text)
         Dim x = "Oops, I don't get it."
 
-        If (TextBox1.Text.ToLower.Contains("hi")) Then
+        If (Regex.IsMatch(TextBox1.Text.ToLower, "\bhi\b")) Then
             x = "Hi, " & name2 & "!"
         End If
 
-        If (TextBox1.Text.ToLower.Contains("hey")) Then
+        If (Regex.IsMatch(TextBox1.Text.ToLower, "\bhey\b")) Then
             x = "Hey, " & name2 & "!"
         End If
 
@@ -94,12 +94,12 @@ Public Class Form4
             x = "Really? After all I've done for you, you hate me?"
         End If
 
-        ' "ok" also matches inside words such as "look" and "book".
-        If (TextBox1.Text.ToLower.Contains("ok")) Then
+        ' "ok" matches only at the start of a word: "okay" counts, "look" and "book" don't.
+        If (Regex.IsMatch(TextBox1.Text.ToLower, "\bok")) Then
             x = "I'm glad that we agree!"
         End If
 
-        If (TextBox1.Text.ToLower.Contains("yes")) Or (TextBox1.Text.ToLower.Contains("no")) Then
+        If (Regex.IsMatch(TextBox1.Text.ToLower, "\byes\b")) Or (Regex.IsMatch(TextBox1.Text.ToLower, "\bno\b")) Then
             x = "OK."
         End If
 

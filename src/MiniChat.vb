@@ -23,10 +23,10 @@ Public Class MiniChat
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim saying As String = "Oops, I don't get it."
-        If TextBox1.Text.ToLower.Contains("hi") = True Then
+        If Regex.IsMatch(TextBox1.Text.ToLower, "\bhi\b") = True Then
             saying = "Hi, " & name2 & "!"
         End If
-        If TextBox1.Text.ToLower.Contains("hey") = True Then
+        If Regex.IsMatch(TextBox1.Text.ToLower, "\bhey\b") = True Then
             saying = "Hey, " & name2 & "!"
         End If
         If TextBox1.Text.ToLower.Contains("hello") = True Then
@@ -82,7 +82,7 @@ Public Class MiniChat
             Peedy.Play("Sad")
             saying = "Really? After all I've done for you, you hate me?"
         End If
-        If TextBox1.Text.ToLower.Contains("ok") = True Then
+        If Regex.IsMatch(TextBox1.Text.ToLower, "\bok") = True Then
             saying = "I'm glad that we agree!"
         End If
         If TextBox1.Text.ToLower.Contains("i'm") = True Then
@@ -103,7 +103,7 @@ Public Class MiniChat
         If TextBox1.Text.ToLower.Contains("i have got to") = True Then
             saying = "Sheesh."
         End If
-        If TextBox1.Text.ToLower.Contains("yes") = True Or TextBox1.Text.ToLower.Contains("no") Then
+        If Regex.IsMatch(TextBox1.Text.ToLower, "\byes\b") = True Or Regex.IsMatch(TextBox1.Text.ToLower, "\bno\b") Then
             saying = "OK."
         End If
         If TextBox1.Text.ToLower.Contains("thanks") = True Then

@@ -28,7 +28,7 @@ Public Class ChatTests
                    End Function
 
         Assert.Equal({"Peedy: Hello, Ann!"}, send("Hello there"))
-        Assert.Equal({"Peedy plays DontRecognize", "Peedy: Oops, I don't get it."}, send("qwerty"))
+        Assert.Equal({"Peedy plays DontRecognize", "Peedy: Oops, I don't get it."}, send("I think I don't know"))
         Assert.Equal({"Peedy plays Idle2_2", "Peedy: You're welcome, Ann!"}, send("What do you eat? Thanks"))
         Assert.Equal("", chat.TextBox1.Text)
         chat.Close()
