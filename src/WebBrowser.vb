@@ -17,7 +17,7 @@ Public Class WebBrowser
     ''' spoken repeatedly.
     ''' </summary>
     Private Sub WebBrowser1_DocumentCompleted(ByVal sender As System.Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs) Handles WebBrowser1.DocumentCompleted
-        Peedy.Speak("Found it!")
         Peedy.Stop()
+        Peedy.Speak("Found it!")
     End Sub
 End Class

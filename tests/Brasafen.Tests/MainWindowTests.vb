@@ -105,10 +105,14 @@ Public Class MainWindowTests
         controls.Button1.PerformClick()
         controls.Button2.PerformClick()
         controls.Button3.PerformClick()
+        Assert.Equal({"Peedy plays Searching", "Peedy: I'm on it!"}, Said())
+
+        ' Mono has no browser engine, so the finished page is raised by hand.
+        Dim completed = GetType(Windows.Forms.WebBrowser).GetMethod("OnDocumentCompleted", BindingFlags.NonPublic Or BindingFlags.Instance)
+        completed.Invoke(browser.WebBrowser1, {New WebBrowserDocumentCompletedEventArgs(New Uri("about:blank"))})
         controls.Close()
         browser.Close()
-
-        Assert.Equal({"Peedy plays Searching", "Peedy: I'm on it!"}, Said())
+        Assert.Equal({"Peedy stops", "Peedy: Found it!"}, Said())
     End Sub
 
     <Fact>
