@@ -20,4 +20,8 @@ Public Class Form2
         Peedy.Speak(RichTextBox1.Text)
         RichTextBox1.Clear()
     End Sub
+
+    Private Sub Form2_FormClosed(sender As System.Object, e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        PeedyController.Characters.Unload("Peedy")
+    End Sub
 End Class

@@ -139,4 +139,8 @@ Public Class Form4
         Peedy.Show()
 
     End Sub
+
+    Private Sub Form4_FormClosed(sender As System.Object, e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        PeedyController.Characters.Unload("Peedy")
+    End Sub
 End Class

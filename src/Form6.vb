@@ -34,4 +34,8 @@ Public Class Form6
     Private Sub Button3_Click(sender As System.Object, e As System.EventArgs) Handles Button3.Click
         WebBrowser.WebBrowser1.Refresh()
     End Sub
+
+    Private Sub Form6_FormClosed(sender As System.Object, e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        PeedyController.Characters.Unload("Peedy")
+    End Sub
 End Class

@@ -126,4 +126,8 @@ Public Class MiniChat
         ' Enter also clicks Send through AcceptButton, so the box is emptied after each reply.
         TextBox1.Clear()
     End Sub
+
+    Private Sub MiniChat_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        PeedyController.Characters.Unload("Peedy")
+    End Sub
 End Class

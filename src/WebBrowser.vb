@@ -20,4 +20,8 @@ Public Class WebBrowser
         Peedy.Stop()
         Peedy.Speak("Found it!")
     End Sub
+
+    Private Sub WebBrowser_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        PeedyController.Characters.Unload("Peedy")
+    End Sub
 End Class

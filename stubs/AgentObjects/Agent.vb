@@ -51,6 +51,12 @@ Public Class AgentCharacters
         loaded(CharacterID) = New Character(CharacterID, owner)
     End Sub
 
+    ''' <summary>Releases this control's character: it gets no more events, and the other controls keep theirs.</summary>
+    Public Sub Unload(ByVal CharacterID As String)
+        CharacterWindow.ForID(CharacterID).Clients.Remove(loaded(CharacterID))
+        loaded.Remove(CharacterID)
+    End Sub
+
     Public Function Character(ByVal CharacterID As String) As IAgentCtlCharacter
         Return loaded(CharacterID)
     End Function
