@@ -1,8 +1,8 @@
 Imports System.Threading
 
 ''' <summary>
-''' Makes the Microsoft Agent character Peedy tell a random riddle or read out a random fact. Each
-''' public call loads the character again and speaks one randomly picked entry.
+''' Makes the Microsoft Agent character Peedy tell a random riddle or read out a random fact. The
+''' first public call loads the character, and each call speaks one randomly picked entry.
 ''' </summary>
 Public Class FactJokeUtils
 
@@ -24,15 +24,17 @@ Public Class FactJokeUtils
     ''' Object, and the value is always 0.
     ''' </summary>
     Public Function tellJoke()
-        ' A new Agent is created on every call, and it replaces the one held in the field from any
-        ' earlier call.
-        PeedyController = New AgentObjects.Agent
+        ' The Agent is created on the first call only, of this function or tellFact; later calls
+        ' reuse it and its loaded character.
+        If PeedyController Is Nothing Then
+            PeedyController = New AgentObjects.Agent
 
-        ' The control must be connected before Characters.Load can load the character.
-        PeedyController.Connected = True
-        PeedyController.Characters.Load("Peedy", "Peedy.acs")
-        ' The ID passed here must match the ID used in Load just above, or no character is found.
-        Peedy = PeedyController.Characters.Character("Peedy")
+            ' The control must be connected before Characters.Load can load the character.
+            PeedyController.Connected = True
+            PeedyController.Characters.Load("Peedy", "Peedy.acs")
+            ' The ID passed here must match the ID used in Load just above, or no character is found.
+            Peedy = PeedyController.Characters.Character("Peedy")
+        End If
         Dim j As Integer
         ' The upper bound of Next is exclusive, so j is 1 to 28, one value for each block below. A
         ' riddle added as case 29 needs the bound raised to 30, or it is never picked.
@@ -275,11 +277,13 @@ Public Class FactJokeUtils
     ''' The return value is always 0.
     ''' </summary>
     Public Function tellFact()
-        PeedyController = New AgentObjects.Agent
+        If PeedyController Is Nothing Then
+            PeedyController = New AgentObjects.Agent
 
-        PeedyController.Connected = True
-        PeedyController.Characters.Load("Peedy", "Peedy.acs")
-        Peedy = PeedyController.Characters.Character("Peedy")
+            PeedyController.Connected = True
+            PeedyController.Characters.Load("Peedy", "Peedy.acs")
+            Peedy = PeedyController.Characters.Character("Peedy")
+        End If
         Dim j As Integer
         ' The upper bound is exclusive, so j is 1 to 21. A fact added as case 22 needs the bound
         ' raised to 23.
