@@ -264,7 +264,7 @@ Public Class Form1 ' MS Agent
         If startedTimer = 1 Then
             ' Int(Rnd() * 12) gives 0 to 11. On 0 nothing is said, so each tick stays silent with
             ' a chance of 1 in 12.
-            Dim randNum As Single = Int((Rnd() * 12)) + 0
+            Dim randNum As Single = Int(Rnd() * 12)
             If (randNum = 1) Then
                 Peedy.Speak("Here's a joke:")
                 jokeUtils.tellJoke()
