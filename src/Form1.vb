@@ -17,7 +17,7 @@ Public Class Form1 ' MS Agent
     ''' Read when the form is constructed, before Form1_Load runs, and set again wherever Form1
     ''' writes name.txt: at the first-run prompt and by Button6.
     ''' </summary>
-    Private name2 = If(System.IO.File.Exists(currentdir & "\name.txt"), System.IO.File.ReadAllText(currentdir & "\name.txt"), "")
+    Private userName = If(System.IO.File.Exists(currentdir & "\name.txt"), System.IO.File.ReadAllText(currentdir & "\name.txt"), "")
     Dim startedTimer As Integer = 0
 
     ''' <summary>
@@ -58,7 +58,7 @@ Public Class Form1 ' MS Agent
             ' The name is saved before the "Yes" marker. If the program stops between these two
             ' lines, the introduction runs again next time.
             System.IO.File.WriteAllText(currentdir & "\name.txt", enteredName)
-            name2 = enteredName
+            userName = enteredName
             System.IO.File.WriteAllText(currentdir & "\intro.txt", "Yes")
             Peedy.Play("Greet")
             Peedy.Speak(enteredName & ". That's a nice name.")
@@ -71,22 +71,22 @@ Public Class Form1 ' MS Agent
             ' minimized program.
             Dim num As Integer = jokeUtils.rn.Next(0, 7)
             If (num = 1) Then
-                Peedy.Speak("Hello again, " & name2 & "!")
+                Peedy.Speak("Hello again, " & userName & "!")
             End If
             If (num = 2) Then
-                Peedy.Speak("Glad to see you again, " & name2 & "!")
+                Peedy.Speak("Glad to see you again, " & userName & "!")
             End If
             If (num = 3) Then
-                Peedy.Speak("Hi, " & name2 & "!")
+                Peedy.Speak("Hi, " & userName & "!")
             End If
             If (num = 4) Then
-                Peedy.Speak("Hey, " & name2 & "! What's up?")
+                Peedy.Speak("Hey, " & userName & "! What's up?")
             End If
             If (num = 5) Then
-                Peedy.Speak("Hi again, " & name2 & "!")
+                Peedy.Speak("Hi again, " & userName & "!")
             End If
             If (num = 6) Then
-                Peedy.Speak("Hey, " & name2 & "!")
+                Peedy.Speak("Hey, " & userName & "!")
             End If
             Peedy.Speak("The main program is minimized. Double-click on me to open it.")
         End If
@@ -188,7 +188,7 @@ Public Class Form1 ' MS Agent
 
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         System.IO.File.WriteAllText(currentdir & "\name.txt", TextBox1.Text)
-        name2 = TextBox1.Text
+        userName = TextBox1.Text
     End Sub
 
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
@@ -270,16 +270,16 @@ Public Class Form1 ' MS Agent
                 jokeUtils.tellJoke()
             End If
             If (randNum = 2) Then
-                Peedy.Speak("Sometimes I think I'm smarter around you, " & name2 & "!")
+                Peedy.Speak("Sometimes I think I'm smarter around you, " & userName & "!")
             End If
             If (randNum = 3) Then
                 Peedy.Speak("It's fantastic how well you work on everything! Keep on going!")
             End If
             If (randNum = 4) Then
-                Peedy.Speak("Sometimes I wonder what I would do without you, " & name2 & "!")
+                Peedy.Speak("Sometimes I wonder what I would do without you, " & userName & "!")
             End If
             If (randNum = 5) Then
-                Peedy.Speak("You have always been a good friend to me, " & name2 & "! I just wanted to say, Thanks.")
+                Peedy.Speak("You have always been a good friend to me, " & userName & "! I just wanted to say, Thanks.")
             End If
             If (randNum = 6) Then
                 Peedy.Speak("One joke just for you:")
@@ -296,10 +296,10 @@ Public Class Form1 ' MS Agent
                 Peedy.Speak("I just love your company! I wish I could get more of it!")
             End If
             If (randNum = 10) Then
-                Peedy.Speak("You are the best thing that has ever happened to me, " + name2 + "!")
+                Peedy.Speak("You are the best thing that has ever happened to me, " + userName + "!")
             End If
             If (randNum = 11) Then
-                Peedy.Speak("You keep me good company, " + name2 + "! I am never bored anymore!")
+                Peedy.Speak("You keep me good company, " + userName + "! I am never bored anymore!")
             End If
         End If
         startedTimer = 1

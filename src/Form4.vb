@@ -10,7 +10,7 @@ Public Class Form4
     ''' directory, not the executable's folder. If name.txt is missing, construction throws before
     ''' the form opens. The contents are used verbatim, including any trailing newline.
     ''' </summary>
-    Dim name2 = File.ReadAllText(System.IO.Directory.GetCurrentDirectory() + "\name.txt")
+    Dim userName = File.ReadAllText(System.IO.Directory.GetCurrentDirectory() + "\name.txt")
     Dim jokeUtils As New FactJokeUtils
 
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
@@ -18,15 +18,15 @@ Public Class Form4
         Dim x = "Oops, I don't get it."
 
         If (Regex.IsMatch(TextBox1.Text.ToLower, "\bhi\b")) Then
-            x = "Hi, " & name2 & "!"
+            x = "Hi, " & userName & "!"
         End If
 
         If (Regex.IsMatch(TextBox1.Text.ToLower, "\bhey\b")) Then
-            x = "Hey, " & name2 & "!"
+            x = "Hey, " & userName & "!"
         End If
 
         If (TextBox1.Text.ToLower.Contains("hello")) Then
-            x = "Hello, " & name2 & "!"
+            x = "Hello, " & userName & "!"
         End If
 
         If (TextBox1.Text.ToLower.Contains("what's up")) Then
@@ -70,7 +70,7 @@ Public Class Form4
         End If
 
         If (TextBox1.Text.ToLower.Contains("who are your friends")) Then
-            x = "My only friend is you, " & name2 & "!"
+            x = "My only friend is you, " & userName & "!"
         End If
 
         If (TextBox1.Text.ToLower.Contains("what do you eat")) Then
@@ -86,7 +86,7 @@ Public Class Form4
 
         If (TextBox1.Text.ToLower.Contains("i love you")) Then
             Peedy.Play("Pleased")
-            x = "I love you too, " + name2 + "! You have always been a good friend to me!"
+            x = "I love you too, " + userName + "! You have always been a good friend to me!"
         End If
 
         If (TextBox1.Text.ToLower.Contains("i hate you")) Then
@@ -104,7 +104,7 @@ Public Class Form4
         End If
 
         If (TextBox1.Text.ToLower.Contains("thanks")) Then
-            x = "You're welcome, " + name2 + "!"
+            x = "You're welcome, " + userName + "!"
         End If
 
         If (TextBox1.Text.ToLower.Contains("a joke")) Then
@@ -114,7 +114,7 @@ Public Class Form4
         End If
 
         If (TextBox1.Text.ToLower.Contains("what's my name")) Then
-            x = "Really? You're gonna ask? Well, it's " & name2 & "!"
+            x = "Really? You're gonna ask? Well, it's " & userName & "!"
         End If
 
         ' The fallback is detected by comparing against the initial text of x, so both strings

@@ -10,7 +10,7 @@ Public Class MiniChat
     ''' executable's folder; a missing file makes construction throw. The whole file, including any
     ''' trailing newline, becomes the name.
     ''' </summary>
-    Dim name2 = File.ReadAllText(String.Concat(Directory.GetCurrentDirectory, "\name.txt"))
+    Dim userName = File.ReadAllText(String.Concat(Directory.GetCurrentDirectory, "\name.txt"))
     Dim jokeUtils As New FactJokeUtils
     Private Sub MiniChat_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         PeedyController = New Agent()
@@ -24,13 +24,13 @@ Public Class MiniChat
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim saying As String = "Oops, I don't get it."
         If Regex.IsMatch(TextBox1.Text.ToLower, "\bhi\b") = True Then
-            saying = "Hi, " & name2 & "!"
+            saying = "Hi, " & userName & "!"
         End If
         If Regex.IsMatch(TextBox1.Text.ToLower, "\bhey\b") = True Then
-            saying = "Hey, " & name2 & "!"
+            saying = "Hey, " & userName & "!"
         End If
         If TextBox1.Text.ToLower.Contains("hello") = True Then
-            saying = "Hello, " & name2 & "!"
+            saying = "Hello, " & userName & "!"
         End If
         If TextBox1.Text.ToLower.Contains("what's up") = True Then
             saying = "I'm being your friend, as usual. " & "What's up with you?"
@@ -63,7 +63,7 @@ Public Class MiniChat
             saying = "I'm Peedy, your personal parrot assistant or PPA!"
         End If
         If TextBox1.Text.ToLower.Contains("who are your friends") = True Then
-            saying = "My only friend is you, " & name2 & "!"
+            saying = "My only friend is you, " & userName & "!"
         End If
         ' An animation plays as soon as its phrase matches, even when a later check replaces the
         ' reply. "what do you eat? thanks" plays Idle2_2 but says "You're welcome".
@@ -76,7 +76,7 @@ Public Class MiniChat
         End If
         If TextBox1.Text.ToLower.Contains("i love you") = True Then
             Peedy.Play("Pleased")
-            saying = "I love you too, " + name2 + "! You have always been a good friend to me!"
+            saying = "I love you too, " + userName + "! You have always been a good friend to me!"
         End If
         If TextBox1.Text.ToLower.Contains("i hate you") = True Then
             Peedy.Play("Sad")
@@ -107,7 +107,7 @@ Public Class MiniChat
             saying = "OK."
         End If
         If TextBox1.Text.ToLower.Contains("thanks") = True Then
-            saying = "You're welcome, " + name2 + "!"
+            saying = "You're welcome, " + userName + "!"
         End If
         If TextBox1.Text.ToLower.Contains("a joke") = True Then
             saying = "Ha ha ha! Get it?"
@@ -116,7 +116,7 @@ Public Class MiniChat
             Peedy.Play("Pleased")
         End If
         If TextBox1.Text.ToLower.Contains("what's my name") = True Then
-            saying = "Really? You're gonna ask? Well, it's " & name2 & "!"
+            saying = "Really? You're gonna ask? Well, it's " & userName & "!"
         End If
         ' This must match the default reply exactly, or unrecognised input loses its animation.
         If saying = "Oops, I don't get it." Then
