@@ -15,117 +15,117 @@ Public Class Form4
 
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
         ListBox1.Items.Add("You: " + TextBox1.Text)
-        Dim x = "Oops, I don't get it."
+        Dim saying = "Oops, I don't get it."
 
         If (Regex.IsMatch(TextBox1.Text.ToLower, "\bhi\b")) Then
-            x = "Hi, " & userName & "!"
+            saying = "Hi, " & userName & "!"
         End If
 
         If (Regex.IsMatch(TextBox1.Text.ToLower, "\bhey\b")) Then
-            x = "Hey, " & userName & "!"
+            saying = "Hey, " & userName & "!"
         End If
 
         If (TextBox1.Text.ToLower.Contains("hello")) Then
-            x = "Hello, " & userName & "!"
+            saying = "Hello, " & userName & "!"
         End If
 
         If (TextBox1.Text.ToLower.Contains("what's up")) Then
-            x = "I'm being your friend, as usual. What's up with you?"
+            saying = "I'm being your friend, as usual. What's up with you?"
         End If
 
         If (TextBox1.Text.ToLower.Contains("what's going on")) Then
-            x = "I'm being your friend, as usual. What's going on with you?"
+            saying = "I'm being your friend, as usual. What's going on with you?"
         End If
 
         If (TextBox1.Text.ToLower.Contains("what are you doing")) Then
-            x = "I'm being your friend, as usual. What are you doing?"
+            saying = "I'm being your friend, as usual. What are you doing?"
         End If
 
         If (TextBox1.Text.ToLower.Contains("what are you up to")) Then
-            x = "I'm being your friend, as usual. What are you up to?"
+            saying = "I'm being your friend, as usual. What are you up to?"
         End If
 
         If (TextBox1.Text.ToLower.Contains("who is your father")) Then
-            x = "I guess you could say Microsoft is my mother and father."
+            saying = "I guess you could say Microsoft is my mother and father."
         End If
 
         If (TextBox1.Text.ToLower.Contains("who is your mother")) Then
-            x = "I guess you could say Microsoft is my mother and father."
+            saying = "I guess you could say Microsoft is my mother and father."
         End If
 
         If (TextBox1.Text.ToLower.Contains("who's your father")) Then
-            x = "I guess you could say Microsoft is my mother and father."
+            saying = "I guess you could say Microsoft is my mother and father."
         End If
 
         If (TextBox1.Text.ToLower.Contains("who is your mother")) Then
-            x = "I guess you could say Microsoft is my mother and father."
+            saying = "I guess you could say Microsoft is my mother and father."
         End If
 
         If (TextBox1.Text.ToLower.Contains("who's your mother")) Then
-            x = "I guess you could say Microsoft is my mother and father."
+            saying = "I guess you could say Microsoft is my mother and father."
         End If
 
         If (TextBox1.Text.ToLower.Contains("who are you")) Then
-            x = "I'm Peedy, your personal parrot assistant or PPA!"
+            saying = "I'm Peedy, your personal parrot assistant or PPA!"
         End If
 
         If (TextBox1.Text.ToLower.Contains("who are your friends")) Then
-            x = "My only friend is you, " & userName & "!"
+            saying = "My only friend is you, " & userName & "!"
         End If
 
         If (TextBox1.Text.ToLower.Contains("what do you eat")) Then
-            x = "Crackers, crackers, and only crackers!"
+            saying = "Crackers, crackers, and only crackers!"
             ' An animation plays as soon as its branch matches, even if a later branch replaces
             ' the reply.
             Peedy.Play("Idle2_2")
         End If
 
         If (TextBox1.Text.ToLower.Contains("you are")) Or (TextBox1.Text.ToLower.Contains("you're")) Then
-            x = "If you say so."
+            saying = "If you say so."
         End If
 
         If (TextBox1.Text.ToLower.Contains("i love you")) Then
             Peedy.Play("Pleased")
-            x = "I love you too, " + userName + "! You have always been a good friend to me!"
+            saying = "I love you too, " + userName + "! You have always been a good friend to me!"
         End If
 
         If (TextBox1.Text.ToLower.Contains("i hate you")) Then
             Peedy.Play("Sad")
-            x = "Really? After all I've done for you, you hate me?"
+            saying = "Really? After all I've done for you, you hate me?"
         End If
 
         ' "ok" matches only at the start of a word: "okay" counts, "look" and "book" don't.
         If (Regex.IsMatch(TextBox1.Text.ToLower, "\bok")) Then
-            x = "I'm glad that we agree!"
+            saying = "I'm glad that we agree!"
         End If
 
         If (Regex.IsMatch(TextBox1.Text.ToLower, "\byes\b")) Or (Regex.IsMatch(TextBox1.Text.ToLower, "\bno\b")) Then
-            x = "OK."
+            saying = "OK."
         End If
 
         If (TextBox1.Text.ToLower.Contains("thanks")) Then
-            x = "You're welcome, " + userName + "!"
+            saying = "You're welcome, " + userName + "!"
         End If
 
         If (TextBox1.Text.ToLower.Contains("a joke")) Then
-            x = "Ha ha ha! Get it?"
+            saying = "Ha ha ha! Get it?"
             jokeUtils.tellJoke()
             Peedy.Play("Pleased")
         End If
 
         If (TextBox1.Text.ToLower.Contains("what's my name")) Then
-            x = "Really? You're gonna ask? Well, it's " & userName & "!"
+            saying = "Really? You're gonna ask? Well, it's " & userName & "!"
         End If
 
-        ' The fallback is detected by comparing against the initial text of x, so both strings
+        ' The fallback is detected by comparing against the initial text of saying, so both strings
         ' must stay identical.
-        If x = "Oops, I don't get it." Then
+        If saying = "Oops, I don't get it." Then
             Peedy.Play("DontRecognize")
         End If
 
         ' Speak is queued after any Play above, so the animation runs before the reply is spoken.
-        Peedy.Speak(x)
-        ListBox1.Items.Add("Peedy: " + x)
+        Peedy.Speak(saying)
+        ListBox1.Items.Add("Peedy: " + saying)
         TextBox1.Clear()
 
     End Sub
