@@ -10,7 +10,7 @@ Public Class MiniChat
     ''' executable's folder; a missing file makes construction throw. The whole file, including any
     ''' trailing newline, becomes the name.
     ''' </summary>
-    Dim userName = File.ReadAllText(String.Concat(Directory.GetCurrentDirectory, "\name.txt"))
+    Dim userName = File.ReadAllText(Directory.GetCurrentDirectory() & "\name.txt")
     Dim jokeUtils As New FactJokeUtils
     Private Sub MiniChat_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         PeedyController = New Agent()
@@ -33,16 +33,16 @@ Public Class MiniChat
             saying = "Hello, " & userName & "!"
         End If
         If TextBox1.Text.ToLower.Contains("what's up") = True Then
-            saying = "I'm being your friend, as usual. " & "What's up with you?"
+            saying = "I'm being your friend, as usual. What's up with you?"
         End If
         If TextBox1.Text.ToLower.Contains("what's going on") = True Then
-            saying = "I'm being your friend, as usual. " & "What's going on with you?"
+            saying = "I'm being your friend, as usual. What's going on with you?"
         End If
         If TextBox1.Text.ToLower.Contains("what are you doing") = True Then
-            saying = "I'm being your friend, as usual. " & "What are you doing?"
+            saying = "I'm being your friend, as usual. What are you doing?"
         End If
         If TextBox1.Text.ToLower.Contains("what are you up to") = True Then
-            saying = "I'm being your friend, as usual. " & "What are you up to?"
+            saying = "I'm being your friend, as usual. What are you up to?"
         End If
         If TextBox1.Text.ToLower.Contains("who is your father") = True Then
             saying = "I guess you could say Microsoft is my mother and father."
