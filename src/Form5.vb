@@ -44,7 +44,6 @@ Public Class Form5
             temp.X += (e.X - MouseDownX)
             temp.Y += (e.Y - MouseDownY)
             Me.Location = temp
-            temp = Nothing
         End If
     End Sub
 
